@@ -1,0 +1,51 @@
+Public Class Pwd
+
+
+    Public Sub New()
+
+    End Sub
+
+    Public Function EncryptPw(ByVal sYpw As String) As String
+        On Error GoTo L0
+
+        Dim aYbytes As Byte()
+        aYbytes = System.Text.Encoding.Default.GetBytes(sYpw.Trim)
+        Dim i As Long
+        Dim sYnpw As String = ""
+        Dim base As Long = 8
+        Dim adder As Long = 2
+        For i = 8 To UBound(aYbytes) + 8
+            If i = 8 Then
+                sYnpw = CStr((aYbytes(i - 8) Xor (i * base)) + adder)
+            Else
+                sYnpw = sYnpw + "-" + CStr((aYbytes(i - 8) Xor (i * base)) + adder)
+            End If
+            base = base + base
+            adder = (base - i) + adder
+        Next
+        Return sYnpw
+L0:
+        Return ""
+    End Function
+
+    Public Function UnEncryptPw(ByVal sYpw As String) As String
+        On Error GoTo L0
+        Dim aYbyites() As Byte
+        Dim i As Long
+        Dim sYxpw() As String = Split(Trim(sYpw), "-")
+        ReDim aYbyites(UBound(sYxpw))
+        Dim base As Long = 8
+        Dim adder As Long = 2
+        For i = 8 To UBound(sYxpw) + 8
+            aYbyites(i - 8) = (sYxpw(i - 8) - adder) Xor (i * base)
+            base = base + base
+            adder = (base - i) + adder
+
+        Next
+        Return System.Text.Encoding.Default.GetString(aYbyites)
+L0:
+        Return ""
+    End Function
+
+
+End Class
