@@ -37,7 +37,7 @@ L0:
         Dim base As Long = 8
         Dim adder As Long = 2
         For i = 8 To UBound(sYxpw) + 8
-            aYbyites(i - 8) = (sYxpw(i - 8) - adder) Xor (i * base)
+            aYbyites(i - 8) = (CLng(sYxpw(i - 8)) - adder) Xor (i * base)
             base = base + base
             adder = (base - i) + adder
 
