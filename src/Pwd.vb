@@ -30,19 +30,19 @@ L0:
 
     Public Function UnEncryptPw(ByVal sYpw As String) As String
         On Error GoTo L0
-        Dim aYbyites() As Byte
+        Dim aYbytes() As Byte
         Dim i As Long
         Dim sYxpw() As String = Split(Trim(sYpw), "-")
-        ReDim aYbyites(UBound(sYxpw))
+        ReDim aYbytes(UBound(sYxpw))
         Dim base As Long = 8
         Dim adder As Long = 2
         For i = 8 To UBound(sYxpw) + 8
-            aYbyites(i - 8) = (CLng(sYxpw(i - 8)) - adder) Xor (i * base)
+            aYbytes(i - 8) = (CLng(sYxpw(i - 8)) - adder) Xor (i * base)
             base = base + base
             adder = (base - i) + adder
 
         Next
-        Return System.Text.Encoding.Default.GetString(aYbyites)
+        Return System.Text.Encoding.Default.GetString(aYbytes)
 L0:
         Return ""
     End Function
