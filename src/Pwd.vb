@@ -6,7 +6,7 @@ Public Class Pwd
     End Sub
 
     Public Function EncryptPw(ByVal sYpw As String) As String
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
 
         Dim aYbytes As Byte()
         aYbytes = System.Text.Encoding.Default.GetBytes(sYpw.Trim)
@@ -24,12 +24,12 @@ Public Class Pwd
             adder = (base - i) + adder
         Next
         Return sYnpw
-L0:
+ErrorHandler:
         Return ""
     End Function
 
     Public Function UnEncryptPw(ByVal sYpw As String) As String
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         Dim aYbytes() As Byte
         Dim i As Long
         Dim sYxpw() As String = Split(Trim(sYpw), "-")
@@ -43,7 +43,7 @@ L0:
 
         Next
         Return System.Text.Encoding.Default.GetString(aYbytes)
-L0:
+ErrorHandler:
         Return ""
     End Function
 
